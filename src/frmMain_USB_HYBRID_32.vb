@@ -15,6 +15,9 @@ Public Class frmMain_USB_HYBRID_32
         InBox25, InBox26, InBox27, InBox28, InBox29, InBox30, InBox31, InBox32 As New RadioButton
     Friend txtch1, txtch2, txtch3, txtch4 As New TextBox
 
+    Private ReadOnly Board As New UsbIo.Board
+    Private WithEvents Poll As New Timer With {.Interval = 100}
+
     Private Sub frmMain_USB_HYBRID_32_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Text = "LanneRio USB I/O 32"
         ClientSize = New Size(490, 290)
@@ -23,7 +26,9 @@ Public Class frmMain_USB_HYBRID_32
                 With Switches(n)(i)
                     .SetBounds(10 + 50 * i, 10 + 70 * n, 45, 24)
                     .Text = CStr(8 * n + i + 1)
+                    .Tag = n
                 End With
+                AddHandler Switches(n)(i).CheckedChanged, AddressOf Switch_CheckedChanged
                 Lamps(n)(i).SetBounds(10 + 50 * i, 35 + 70 * n, 45, 24)
                 Lamps(n)(i).AutoCheck = False
                 Controls.Add(Switches(n)(i))
@@ -32,6 +37,7 @@ Public Class frmMain_USB_HYBRID_32
             myChannel(n).SetBounds(410, 20 + 70 * n, 70, 24)
             Controls.Add(myChannel(n))
         Next
+        Poll.Start()
     End Sub
 
     Private Function Switches() As CheckBox()()
@@ -41,4 +47,24 @@ Public Class frmMain_USB_HYBRID_32
     Private Function Lamps() As RadioButton()()
         Return {myInBox1, myInBox2, myInBox3, myInBox4}
     End Function
+
+    ''' <summary>Writes the bank of the switch that changed: bit i set when its switch i is ticked.</summary>
+    Private Sub Switch_CheckedChanged(sender As Object, e As EventArgs)
+        Dim value = 0
+        For i = 0 To 7
+            If Switches(sender.Tag)(i).Checked Then value = value Or (1 << i)
+        Next
+        Board.WriteOutputs(sender.Tag + 1, CByte(value))
+    End Sub
+
+    ''' <summary>Lights each bank's lamps from its inputs and shows their value in its channel box.</summary>
+    Private Sub Poll_Tick(sender As Object, e As EventArgs) Handles Poll.Tick
+        For n = 0 To 3
+            Dim value = Board.ReadInputs(n + 1)
+            For i = 0 To 7
+                Lamps(n)(i).Checked = (value And (1 << i)) <> 0
+            Next
+            myChannel(n).Text = CStr(value)
+        Next
+    End Sub
 End Class
