@@ -17,10 +17,13 @@ Public Class frmMain_USB_HYBRID_32
 
     Private ReadOnly Board As New UsbIo.Board
     Private WithEvents Poll As New Timer With {.Interval = 100}
+    Private Switches()() As CheckBox, Lamps()() As RadioButton
 
     Private Sub frmMain_USB_HYBRID_32_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Text = "LanneRio USB I/O 32"
         ClientSize = New Size(490, 290)
+        Switches = {myCheckBoxen1, myCheckBoxen2, myCheckBoxen3, myCheckBoxen4}
+        Lamps = {myInBox1, myInBox2, myInBox3, myInBox4}
         For n = 0 To 3
             For i = 0 To 7
                 With Switches(n)(i)
@@ -39,14 +42,6 @@ Public Class frmMain_USB_HYBRID_32
         Next
         Poll.Start()
     End Sub
-
-    Private Function Switches() As CheckBox()()
-        Return {myCheckBoxen1, myCheckBoxen2, myCheckBoxen3, myCheckBoxen4}
-    End Function
-
-    Private Function Lamps() As RadioButton()()
-        Return {myInBox1, myInBox2, myInBox3, myInBox4}
-    End Function
 
     ''' <summary>Writes the bank of the switch that changed: bit i set when its switch i is ticked.</summary>
     Private Sub Switch_CheckedChanged(sender As Object, e As EventArgs)
