@@ -6,7 +6,7 @@ Module ControlArray
     ''' <summary>
     ''' Bank n, index i (0 to 7) is switch 8*(n-1)+i+1. For example, myCheckBoxen3(4) is CheckBox21.
     ''' </summary>
-    Public myCheckBoxen1() As CheckBox = {frmMain_USB_HYBRID_32.Checkbox1, frmMain_USB_HYBRID_32.CheckBox2,
+    Public myCheckBoxen1() As CheckBox = {frmMain_USB_HYBRID_32.CheckBox1, frmMain_USB_HYBRID_32.CheckBox2,
             frmMain_USB_HYBRID_32.CheckBox3, frmMain_USB_HYBRID_32.CheckBox4, frmMain_USB_HYBRID_32.CheckBox5,
             frmMain_USB_HYBRID_32.CheckBox6, frmMain_USB_HYBRID_32.CheckBox7, frmMain_USB_HYBRID_32.CheckBox8}
 
